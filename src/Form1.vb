@@ -1243,9 +1243,9 @@ Public Class Form1
     '********************************************************************
     'iniファイルへセクションを書き込むプロシージャ指定の宣言文
     '********************************************************************
-    Declare Ansi Function WritePrivateProfileSection Lib "kernel32" Alias "WritePrivateProfileSectionA" _
-    (ByVal lpAppName As String, _
-    ByVal lpString As String, _
-    ByVal lpFileName As String) _
+    Declare Unicode Function WritePrivateProfileSection Lib "kernel32" Alias "WritePrivateProfileSectionW" _
+    (<MarshalAs(UnmanagedType.LPWStr)> ByVal lpAppName As String, _
+    <MarshalAs(UnmanagedType.LPWStr)> ByVal lpString As String, _
+    <MarshalAs(UnmanagedType.LPWStr)> ByVal lpFileName As String) _
     As Integer
 End Class
