@@ -234,6 +234,8 @@ Public Class Form1
                         b11 = key_value(1)
                     Case "button12"
                         b12 = key_value(1)
+                    Case "button13"
+                        b13 = key_value(1)
                     Case "nolimitmode"
                         nolimitmode = key_value(1)
                     Case "stagenum"

@@ -51,4 +51,13 @@ Public Class LoadSaveTests
             Assert.Contains("shotkey=""Q""", lines)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ThirteenthRoleIsLoadedAndSavedBack()
+        Using form = Open(Sample)
+            Assert.Equal("一時停止", form.CBox13.Text)
+            form.bSave.PerformClick()
+            Assert.Contains("button13=""pause""", Saved())
+        End Using
+    End Sub
 End Class
