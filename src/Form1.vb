@@ -1207,6 +1207,13 @@ Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Runs only when focus leaves the box, like StagenumBox_Leave.
+    ''' </summary>
+    Private Sub AsobiBox_Leave(sender As Object, e As EventArgs) Handles AsobiBox.Leave
+        asobi = AsobiBox.Text
+    End Sub
+
     Private Sub Cnolimitmode_CheckedChanged(sender As Object, e As EventArgs) Handles Cnolimitmode.CheckedChanged
         If Cnolimitmode.Checked = True Then
             nolimitmode = "1"
