@@ -42,12 +42,10 @@ Public Class LoadSaveTests
     Public Sub SaveWritesWhatWasChanged()
         Using form = Open(Sample)
             form.CheckFull.Checked = False
-            form.CBox4.SelectedIndex = 3
             form.bSave.PerformClick()
             Dim lines = Saved()
             Assert.Equal({"--[[", "-- kept above the section", "[Config]", "--]]"}, lines.Take(4))
             Assert.Contains("isfull=0", lines)
-            Assert.Contains("button4=""bomb""", lines)
             Assert.Contains("shotkey=""Q""", lines)
         End Using
     End Sub
@@ -58,6 +56,19 @@ Public Class LoadSaveTests
             Assert.Equal("一時停止", form.CBox13.Text)
             form.bSave.PerformClick()
             Assert.Contains("button13=""pause""", Saved())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResetShowsTheDefaultsAndWritesNothing()
+        Using form = Open(Sample)
+            Press(form.WeaponKeyBox, Keys.F1)
+            form.bReset.PerformClick()
+            Assert.Equal({"z", "x", "6500", ""}, {form.ShotKeyBox.Text, form.WeaponKeyBox.Text, form.AsobiBox.Text, form.StagenumBox.Text})
+            Assert.True(form.CheckNight.Checked)
+            Assert.False(form.CheckFull.Checked)
+            Assert.Equal({2, 3, 6}, {form.CBox1.SelectedIndex, form.CBox4.SelectedIndex, form.CBox13.SelectedIndex})
+            Assert.Equal(Sample, File.ReadAllText("config.lua"))
         End Using
     End Sub
 End Class

@@ -14,6 +14,19 @@ Module Window
         Return form
     End Function
 
+    ''' <summary>Presses a key in a box, as the keyboard does.</summary>
+    Public Sub Press(box As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(box, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Types text into a box and leaves it for 設定を保存.</summary>
+    Public Sub Type(form As Form1, box As TextBox, text As String)
+        box.Focus()
+        box.Text = text
+        form.bSave.Focus()
+    End Sub
+
     Public Function Saved() As String()
         Return File.ReadAllLines("config.lua")
     End Function
