@@ -79,14 +79,15 @@ static const char *find_section(const char *text, const char *name)
  */
 int GetPrivateProfileSectionA(const char *app, char *buffer, int size, const char *file)
 {
-    char *path = unix_path(file), *text = load(path);
-    const char *line = text ? find_section(text, app) : NULL;
+    char *path, *text;
+    const char *line;
     int count = 0;
-    free(path);
-    if (size < 2) {
-        free(text);
+    if (size < 2)
         return 0;
-    }
+    path = unix_path(file);
+    text = load(path);
+    line = text ? find_section(text, app) : NULL;
+    free(path);
     for (; line && *line && !is_header(line, NULL); line = next_line(line)) {
         int n = line_length(line);
         if (n == 0)
@@ -109,12 +110,11 @@ int GetPrivateProfileSectionA(const char *app, char *buffer, int size, const cha
     return count;
 }
 
-/* Appends UTF-16 text as UTF-8, count units long (up to a NUL when count is -1). */
-static size_t put_utf8(char *out, const unsigned short *in, long count)
+/* Writes count units of UTF-16 text as UTF-8, NUL-ended, and returns its length in bytes. */
+static size_t put_utf8(char *out, const unsigned short *in, size_t count)
 {
-    size_t n = 0;
-    long i;
-    for (i = 0; count < 0 ? in[i] != 0 : i < count; i++) {
+    size_t n = 0, i;
+    for (i = 0; i < count; i++) {
         unsigned long c = in[i];
         if (c >= 0xD800 && c < 0xDC00 && in[i + 1] >= 0xDC00 && in[i + 1] < 0xE000)
             c = 0x10000 + ((c - 0xD800) << 10) + (in[++i] - 0xDC00);
@@ -154,33 +154,30 @@ static size_t utf16_length(const unsigned short *s)
 int WritePrivateProfileSectionW(const unsigned short *app, const unsigned short *entries,
                                 const unsigned short *file)
 {
-    size_t units = 0, n;
+    size_t units = 0, n, len;
     char *name = malloc(4 * utf16_length(app) + 1), *wide_path = malloc(4 * utf16_length(file) + 1);
     char *path, *text, *body;
+    const unsigned short *entry;
     const char *start, *rest;
     FILE *f;
     while (entries[units] != 0 || entries[units + 1] != 0)
         units++;
-    put_utf8(name, app, -1);
-    put_utf8(wide_path, file, -1);
+    put_utf8(name, app, utf16_length(app));
+    put_utf8(wide_path, file, utf16_length(file));
     path = unix_path(wide_path);
     free(wide_path);
     text = load(path);
     if (!text)
         text = strdup("");
 
-    /* The entries, one a line. */
+    /* The entries, one a line, up to the empty one that the second NUL ends. */
     body = malloc(5 * units + 3);
-    for (n = 0; units > 0;) {
-        size_t len = utf16_length(entries);
-        n += put_utf8(body + n, entries, len);
+    body[0] = '\0';
+    for (n = 0, entry = entries; *entry; entry += len + 1) {
+        len = utf16_length(entry);
+        n += put_utf8(body + n, entry, len);
         n += sprintf(body + n, "\r\n");
-        if (len >= units)
-            break;
-        units -= len + 1;
-        entries += len + 1;
     }
-    body[n] = '\0';
 
     f = fopen(path, "wb");
     free(path);

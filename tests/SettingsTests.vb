@@ -16,9 +16,10 @@ Public Class SettingsTests
                 box.Checked = Not box.Checked
             Next
             form.bSave.PerformClick()
+            Dim lines = Saved()
             Assert.Equal({"opskip=1", "heavyreplay=1", "isfull=1", "highpriority=0", "lowmode=0", "isfps=0", "nightmode=0"},
-                Saved().SkipWhile(Function(line) line <> "opskip=1").Take(7))
-            Assert.Contains("nolimitmode=1", Saved())
+                lines.SkipWhile(Function(line) line <> "opskip=1").Take(7))
+            Assert.Contains("nolimitmode=1", lines)
         End Using
     End Sub
 
