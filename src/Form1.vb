@@ -146,9 +146,8 @@ Public Class Form1
     ''' way the controls are then filled from the fields.
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' This check uses the working directory, while the read below uses StartupPath. They name
-        ' the same file only when the program is started from its own folder.
-        If IO.File.Exists("config.lua") Then
+        ' The file is looked for beside the program, where the read below and save find it too.
+        If IO.File.Exists(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "config.lua")) Then
 
             'ファイルを開く
             Dim buf As New String(" "c, 1024)
@@ -328,14 +327,14 @@ Public Class Form1
         Dim isfps As String = Me.isfps
         Dim nightmode As String = Me.nightmode
         ' Or 0 leaves the number unchanged and only forces the text into an Int64. Text that is
-        ' not a number throws here, before anything is written.
-        Dim stagenum As Int64 = Me.stagenum Or 0
+        ' not a number is saved as 0, stage select off, like an empty box.
+        Dim stagenum As Int64 = If(IsNumeric(Me.stagenum), Me.stagenum Or 0, 0)
         Dim nolimitmode As String = Me.nolimitmode
 
-        ' As in Form1_Load, this check is relative to the working directory, while the section
-        ' write uses StartupPath.
-        If IO.File.Exists("config.lua") = False Then
-            Dim writer As New IO.StreamWriter("config.lua", False)
+        ' As in Form1_Load, the file is the one beside the program, which the section write uses.
+        Dim ap As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "config.lua")
+        If IO.File.Exists(ap) = False Then
+            Dim writer As New IO.StreamWriter(ap, False)
             ' "--[[" opens a Lua long comment above any section header. The profile API ignores
             ' text before the first section, and the "--]]" entry written below closes the comment
             ' after the "[Config]" line.
@@ -343,7 +342,6 @@ Public Class Form1
             writer.Close()
         End If
 
-        Dim ap As String = System.Windows.Forms.Application.StartupPath + "\config.lua"
         ' Entries are separated by null characters and the list ends with two, the layout
         ' WritePrivateProfileSection takes. The call replaces the whole section, so any key not
         ' listed here is dropped on every save. The first entry "--]]" closes the Lua long comment

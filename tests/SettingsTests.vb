@@ -49,12 +49,14 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub StageThatIsNotANumberStopsTheSaveBeforeWriting()
-        Using form = Open()
-            Dim before = File.ReadAllText("config.lua")
+    Public Sub StageThatIsNotANumberSavesStageSelectOff()
+        Using form = Open(LoadSaveTests.Sample)
             Type(form, form.StagenumBox, "abc")
-            Assert.Throws(Of InvalidCastException)(Sub() form.bSave.PerformClick())
-            Assert.Equal(before, File.ReadAllText("config.lua"))
+            form.CheckFull.Checked = False
+            form.bSave.PerformClick()
+            Dim lines = Saved()
+            Assert.Contains("stagenum=0", lines)
+            Assert.Contains("isfull=0", lines)
         End Using
     End Sub
 End Class
