@@ -147,11 +147,11 @@ Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The file is looked for beside the program, where the read below and save find it too.
-        If IO.File.Exists(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "config.lua")) Then
+        Dim app As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "config.lua")
+        If IO.File.Exists(app) Then
 
             'ファイルを開く
             Dim buf As New String(" "c, 1024)
-            Dim app As String = System.Windows.Forms.Application.StartupPath + "\config.lua"
             ' Section names are matched without regard to case, so "CONFIG" finds the "Config"
             ' section that save writes.
             Dim section As String = "CONFIG"
