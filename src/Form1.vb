@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 ''' <summary>
 ''' Settings window. Every option is held as a string in the form it takes in config.lua: switches
 ''' as "0" or "1", keys as key names, and gamepad buttons b1–b13 as role names. The field defaults
-''' are repeated in Button3_Click, so keep the two in step.
+''' are repeated in bReset_Click, so keep the two in step.
 ''' </summary>
 Public Class Form1
     Public nightmode As String = "1"
@@ -498,7 +498,7 @@ Public Class Form1
     ''' executables found in the working directory, checked in this fixed order, and closes the
     ''' window. If none exists, a message is shown and the window stays open.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles bSaveAndRun.Click
+    Private Sub bSaveAndRun_Click(sender As Object, e As EventArgs) Handles bSaveAndRun.Click
         save()
         If IO.File.Exists("nscr.exe") Then
             System.Diagnostics.Process.Start("nscr.exe")
@@ -544,7 +544,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles bSave.Click
+    Private Sub bSave_Click(sender As Object, e As EventArgs) Handles bSave.Click
         ' Saves without launching the game.
         save()
     End Sub
@@ -553,7 +553,7 @@ Public Class Form1
     ''' Restores the field defaults without saving. Only bSave or bSaveAndRun write them to the
     ''' file.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles bReset.Click
+    Private Sub bReset_Click(sender As Object, e As EventArgs) Handles bReset.Click
         nightmode = "1"
         isfps = "1"
         lowmode = "1"
@@ -596,43 +596,43 @@ Public Class Form1
     ''' The combo handlers keep b1–b13 in step with the selected role. They also run when drawconfig
     ''' sets SelectedIndex.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox1.SelectedIndexChanged
+    Private Sub CBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox1.SelectedIndexChanged
         b1 = padnakami2(CBox1.SelectedIndex)
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox2.SelectedIndexChanged
+    Private Sub CBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox2.SelectedIndexChanged
         b2 = padnakami2(CBox2.SelectedIndex)
     End Sub
-    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox3.SelectedIndexChanged
+    Private Sub CBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox3.SelectedIndexChanged
         b3 = padnakami2(CBox3.SelectedIndex)
     End Sub
-    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox4.SelectedIndexChanged
+    Private Sub CBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox4.SelectedIndexChanged
         b4 = padnakami2(CBox4.SelectedIndex)
     End Sub
-    Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox5.SelectedIndexChanged
+    Private Sub CBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox5.SelectedIndexChanged
         b5 = padnakami2(CBox5.SelectedIndex)
     End Sub
-    Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox6.SelectedIndexChanged
+    Private Sub CBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox6.SelectedIndexChanged
         b6 = padnakami2(CBox6.SelectedIndex)
     End Sub
-    Private Sub ComboBox7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox7.SelectedIndexChanged
+    Private Sub CBox7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox7.SelectedIndexChanged
         b7 = padnakami2(CBox7.SelectedIndex)
     End Sub
-    Private Sub ComboBox8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox8.SelectedIndexChanged
+    Private Sub CBox8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox8.SelectedIndexChanged
         b8 = padnakami2(CBox8.SelectedIndex)
     End Sub
-    Private Sub ComboBox9_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox9.SelectedIndexChanged
+    Private Sub CBox9_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox9.SelectedIndexChanged
         b9 = padnakami2(CBox9.SelectedIndex)
     End Sub
-    Private Sub ComboBox10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox10.SelectedIndexChanged
+    Private Sub CBox10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox10.SelectedIndexChanged
         b10 = padnakami2(CBox10.SelectedIndex)
     End Sub
-    Private Sub ComboBox11_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox11.SelectedIndexChanged
+    Private Sub CBox11_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox11.SelectedIndexChanged
         b11 = padnakami2(CBox11.SelectedIndex)
     End Sub
-    Private Sub ComboBox12_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox12.SelectedIndexChanged
+    Private Sub CBox12_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox12.SelectedIndexChanged
         b12 = padnakami2(CBox12.SelectedIndex)
     End Sub
-    Private Sub ComboBox13_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox13.SelectedIndexChanged
+    Private Sub CBox13_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBox13.SelectedIndexChanged
         b13 = padnakami2(CBox13.SelectedIndex)
     End Sub
 
@@ -744,8 +744,8 @@ Public Class Form1
         ' was rejected.
         UKeyBox.Text = upkey
 
-        ' Handled stops the TextBox from acting on the key itself. The KeyPress handlers below
-        ' suppress the typed character.
+        ' Handled stops the TextBox from acting on the key itself. KeyBox_KeyPress
+        ' suppresses the typed character.
         e.Handled = True
     End Sub
 
@@ -986,7 +986,7 @@ Public Class Form1
     ''' <summary>
     ''' Same capture rules as UKeyBox_KeyDown, storing into pausekey.
     ''' </summary>
-    Private Sub TextBox7_KeyDown(sender As Object, e As KeyEventArgs) Handles PauseKeyBox.KeyDown
+    Private Sub PauseKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles PauseKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
         If keyValue = 12 Or keyValue = 13 Or _
@@ -1103,7 +1103,7 @@ Public Class Form1
     ''' <summary>
     ''' Same capture rules as UKeyBox_KeyDown, storing into Rshotkey.
     ''' </summary>
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles RshotKeyBox.KeyDown
+    Private Sub RshotKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles RshotKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
         If keyValue = 12 Or keyValue = 13 Or _
@@ -1143,17 +1143,10 @@ Public Class Form1
     ''' <summary>
     ''' Swallows the typed character so the key boxes only ever show what the KeyDown handlers set.
     ''' </summary>
-    Private Sub TextBox7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
+    Private Sub KeyBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
         ShotKeyBox.KeyPress, WeaponKeyBox.KeyPress, BombKeyBox.KeyPress, PauseKeyBox.KeyPress, _
         UKeyBox.KeyPress, DKeyBox.KeyPress, RKeyBox.KeyPress, LKeyBox.KeyPress, _
         ARMKeyBox.KeyPress, CheckBox2.KeyPress, RshotKeyBox.KeyPress, resetKeyBox.KeyPress
-
-        e.Handled = True
-    End Sub
-    Private Sub resetKeyBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
-        ShotKeyBox.KeyPress, WeaponKeyBox.KeyPress, BombKeyBox.KeyPress, PauseKeyBox.KeyPress, _
-        UKeyBox.KeyPress, DKeyBox.KeyPress, RKeyBox.KeyPress, LKeyBox.KeyPress, _
-        ARMKeyBox.KeyPress, CheckBox2.KeyPress, RshotKeyBox.KeyPress
 
         e.Handled = True
     End Sub
