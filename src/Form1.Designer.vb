@@ -76,9 +76,9 @@ Partial Class Form1
         Me.CheckLow = New System.Windows.Forms.CheckBox()
         Me.CheckPriority = New System.Windows.Forms.CheckBox()
         Me.CheckFull = New System.Windows.Forms.CheckBox()
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.CheckXbox = New System.Windows.Forms.CheckBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.CheckSkip = New System.Windows.Forms.CheckBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.RshotKeyBox = New System.Windows.Forms.TextBox()
         Me.Cnolimitmode = New System.Windows.Forms.CheckBox()
@@ -86,7 +86,7 @@ Partial Class Form1
         Me.Label4 = New System.Windows.Forms.Label()
         Me.resetKeyBox = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.CheckReplay = New System.Windows.Forms.CheckBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
@@ -605,17 +605,17 @@ Partial Class Form1
         Me.CheckFull.Text = "フルスクリーンで起動する"
         Me.CheckFull.UseVisualStyleBackColor = True
         '
-        'CheckBox1
+        'CheckXbox
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Checked = True
-        Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CheckBox1.Location = New System.Drawing.Point(558, 28)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(49, 16)
-        Me.CheckBox1.TabIndex = 55
-        Me.CheckBox1.Text = "Xbox"
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.CheckXbox.AutoSize = True
+        Me.CheckXbox.Checked = True
+        Me.CheckXbox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckXbox.Location = New System.Drawing.Point(558, 28)
+        Me.CheckXbox.Name = "CheckXbox"
+        Me.CheckXbox.Size = New System.Drawing.Size(49, 16)
+        Me.CheckXbox.TabIndex = 55
+        Me.CheckXbox.Text = "Xbox"
+        Me.CheckXbox.UseVisualStyleBackColor = True
         '
         'Label2
         '
@@ -627,15 +627,15 @@ Partial Class Form1
         Me.Label2.TabIndex = 56
         Me.Label2.Text = "(クリック→割り当てるキーを押す)"
         '
-        'CheckBox2
+        'CheckSkip
         '
-        Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(12, 187)
-        Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.Size = New System.Drawing.Size(136, 16)
-        Me.CheckBox2.TabIndex = 57
-        Me.CheckBox2.Text = "起動後即座に開始する"
-        Me.CheckBox2.UseVisualStyleBackColor = True
+        Me.CheckSkip.AutoSize = True
+        Me.CheckSkip.Location = New System.Drawing.Point(12, 187)
+        Me.CheckSkip.Name = "CheckSkip"
+        Me.CheckSkip.Size = New System.Drawing.Size(136, 16)
+        Me.CheckSkip.TabIndex = 57
+        Me.CheckSkip.Text = "起動後即座に開始する"
+        Me.CheckSkip.UseVisualStyleBackColor = True
         '
         'Label3
         '
@@ -704,15 +704,15 @@ Partial Class Form1
         Me.Label5.TabIndex = 64
         Me.Label5.Text = "リセット"
         '
-        'CheckBox3
+        'CheckReplay
         '
-        Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(12, 209)
-        Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.Size = New System.Drawing.Size(147, 16)
-        Me.CheckBox3.TabIndex = 65
-        Me.CheckBox3.Text = "リプレイずれの強引な予防"
-        Me.CheckBox3.UseVisualStyleBackColor = True
+        Me.CheckReplay.AutoSize = True
+        Me.CheckReplay.Location = New System.Drawing.Point(12, 209)
+        Me.CheckReplay.Name = "CheckReplay"
+        Me.CheckReplay.Size = New System.Drawing.Size(147, 16)
+        Me.CheckReplay.TabIndex = 65
+        Me.CheckReplay.Text = "リプレイずれの強引な予防"
+        Me.CheckReplay.UseVisualStyleBackColor = True
         '
         'Label6
         '
@@ -731,7 +731,7 @@ Partial Class Form1
         Me.BackColor = System.Drawing.SystemColors.Menu
         Me.ClientSize = New System.Drawing.Size(634, 451)
         Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.CheckBox3)
+        Me.Controls.Add(Me.CheckReplay)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.resetKeyBox)
         Me.Controls.Add(Me.Label4)
@@ -739,9 +739,9 @@ Partial Class Form1
         Me.Controls.Add(Me.Cnolimitmode)
         Me.Controls.Add(Me.RshotKeyBox)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.CheckSkip)
         Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.CheckXbox)
         Me.Controls.Add(Me.CheckFull)
         Me.Controls.Add(Me.CheckPriority)
         Me.Controls.Add(Me.CheckLow)
@@ -861,9 +861,9 @@ Partial Class Form1
     Friend WithEvents CheckLow As System.Windows.Forms.CheckBox
     Friend WithEvents CheckPriority As System.Windows.Forms.CheckBox
     Friend WithEvents CheckFull As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckXbox As System.Windows.Forms.CheckBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckSkip As System.Windows.Forms.CheckBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents RshotKeyBox As System.Windows.Forms.TextBox
     Friend WithEvents Cnolimitmode As System.Windows.Forms.CheckBox
@@ -871,7 +871,7 @@ Partial Class Form1
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents resetKeyBox As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckReplay As System.Windows.Forms.CheckBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
 
 End Class

@@ -442,14 +442,14 @@ Public Class Form1
             CheckPad.Checked = True
         End If
         If opskip = "1" Then
-            CheckBox2.Checked = True
+            CheckSkip.Checked = True
         Else
-            CheckBox2.Checked = False
+            CheckSkip.Checked = False
         End If
         If heavyreplay = "1" Then
-            CheckBox3.Checked = True
+            CheckReplay.Checked = True
         Else
-            CheckBox3.Checked = False
+            CheckReplay.Checked = False
         End If
         If nolimitmode = "1" Then
             Cnolimitmode.Checked = True
@@ -1146,7 +1146,7 @@ Public Class Form1
     Private Sub KeyBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
         ShotKeyBox.KeyPress, WeaponKeyBox.KeyPress, BombKeyBox.KeyPress, PauseKeyBox.KeyPress, _
         UKeyBox.KeyPress, DKeyBox.KeyPress, RKeyBox.KeyPress, LKeyBox.KeyPress, _
-        ARMKeyBox.KeyPress, CheckBox2.KeyPress, RshotKeyBox.KeyPress, resetKeyBox.KeyPress
+        ARMKeyBox.KeyPress, CheckSkip.KeyPress, RshotKeyBox.KeyPress, resetKeyBox.KeyPress
 
         e.Handled = True
     End Sub
@@ -1155,8 +1155,8 @@ Public Class Form1
     ''' Only relabels the thirteen rows, either as Xbox button names or as plain numbers. The saved
     ''' button1–button13 keys are not affected.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
-        If CheckBox1.Checked Then
+    Private Sub CheckXbox_CheckedChanged(sender As Object, e As EventArgs) Handles CheckXbox.CheckedChanged
+        If CheckXbox.Checked Then
             Label01.Text = "  A"
             Label02.Text = "  B"
             Label03.Text = "  X"
@@ -1213,16 +1213,16 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
-        If CheckBox2.Checked = True Then
+    Private Sub CheckSkip_CheckedChanged(sender As Object, e As EventArgs) Handles CheckSkip.CheckedChanged
+        If CheckSkip.Checked = True Then
             opskip = "1"
         Else
             opskip = "0"
         End If
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
-        If CheckBox3.Checked = True Then
+    Private Sub CheckReplay_CheckedChanged(sender As Object, e As EventArgs) Handles CheckReplay.CheckedChanged
+        If CheckReplay.Checked = True Then
             heavyreplay = "1"
         Else
             heavyreplay = "0"

@@ -30,9 +30,9 @@ Public Class PadTests
     Public Sub XboxRelabelsTheRowsOnly()
         Using form = Open()
             Dim before = Saved()
-            form.CheckBox1.Checked = False
+            form.CheckXbox.Checked = False
             Assert.Equal({"  １", "１３"}, {form.Label01.Text, form.Label13.Text})
-            form.CheckBox1.Checked = True
+            form.CheckXbox.Checked = True
             Assert.Equal({"  A", "茸"}, {form.Label01.Text, form.Label13.Text})
             form.bSave.PerformClick()
             Assert.Equal(before, Saved())

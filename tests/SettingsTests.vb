@@ -12,7 +12,7 @@ Public Class SettingsTests
     Public Sub EachSwitchSavesZeroOrOne()
         Using form = Open()
             For Each box In {form.CheckNight, form.CheckFPS, form.CheckLow, form.CheckPriority, form.CheckFull,
-                    form.CheckBox2, form.CheckBox3, form.Cnolimitmode}
+                    form.CheckSkip, form.CheckReplay, form.Cnolimitmode}
                 box.Checked = Not box.Checked
             Next
             form.bSave.PerformClick()
@@ -31,7 +31,7 @@ Public Class SettingsTests
         Using form = Open(lua)
             Assert.All({form.CheckNight, form.CheckFPS, form.CheckLow, form.CheckPriority, form.CheckPad},
                 Sub(box) Assert.True(box.Checked, box.Name))
-            Assert.All({form.CheckFull, form.CheckBox2, form.CheckBox3, form.Cnolimitmode},
+            Assert.All({form.CheckFull, form.CheckSkip, form.CheckReplay, form.Cnolimitmode},
                 Sub(box) Assert.False(box.Checked, box.Name))
         End Using
     End Sub
