@@ -704,17 +704,17 @@ Public Class Form1
     Private Sub UKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles UKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        ' Only these Keys codes are taken: 12 Clear, 13 Enter, 16–18 Shift, Control and Alt, 32
-        ' Space, 37–40 the arrows, 45 Insert, 48–57 the top-row digits, 65–90 A–Z, and 112–123
-        ' F1–F12. Any other key leaves upkey unchanged unless a modifier is held.
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        ' Only these keys are taken: Clear, Enter, Shift, Control and Alt (ShiftKey to Menu), Space,
+        ' the arrows, Insert, the top-row digits, A–Z, and F1–F12. Any other key leaves upkey
+        ' unchanged unless a modifier is held.
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             ' KeyData names the key together with any held modifiers, e.g. "A, Shift". Dtoru turns
             ' digit names such as "D5" into "5".
             upkey = Dtoru(e.KeyData.ToString)
@@ -755,14 +755,14 @@ Public Class Form1
     Private Sub DKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles DKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             downkey = Dtoru(e.KeyData.ToString)
             DKeyBox.Text = downkey
         End If
@@ -794,14 +794,14 @@ Public Class Form1
     Private Sub LKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles LKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             leftkey = Dtoru(e.KeyData.ToString)
             LKeyBox.Text = leftkey
         End If
@@ -833,14 +833,14 @@ Public Class Form1
     Private Sub RKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles RKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             rightkey = Dtoru(e.KeyData.ToString)
             RKeyBox.Text = rightkey
         End If
@@ -872,14 +872,14 @@ Public Class Form1
     Private Sub ShotKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles ShotKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             shotkey = Dtoru(e.KeyData.ToString)
             ShotKeyBox.Text = shotkey
         End If
@@ -911,14 +911,14 @@ Public Class Form1
     Private Sub WeaponKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles WeaponKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             weaponkey = Dtoru(e.KeyData.ToString)
             WeaponKeyBox.Text = weaponkey
         End If
@@ -950,14 +950,14 @@ Public Class Form1
     Private Sub BombKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles BombKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             bombkey = Dtoru(e.KeyData.ToString)
             BombKeyBox.Text = bombkey
         End If
@@ -989,14 +989,14 @@ Public Class Form1
     Private Sub PauseKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles PauseKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             pausekey = Dtoru(e.KeyData.ToString)
             PauseKeyBox.Text = pausekey
         End If
@@ -1028,14 +1028,14 @@ Public Class Form1
     Private Sub resetKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles resetKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             resetkey = Dtoru(e.KeyData.ToString)
             resetKeyBox.Text = resetkey
         End If
@@ -1067,14 +1067,14 @@ Public Class Form1
     Private Sub ARMKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles ARMKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             ARMkey = Dtoru(e.KeyData.ToString)
             ARMKeyBox.Text = ARMkey
         End If
@@ -1106,14 +1106,14 @@ Public Class Form1
     Private Sub RshotKeyBox_KeyDown(sender As Object, e As KeyEventArgs) Handles RshotKeyBox.KeyDown
 
         Dim keyValue As Integer = CType(e.KeyCode, Integer)
-        If keyValue = 12 Or keyValue = 13 Or _
-            (16 <= keyValue And keyValue <= 18) Or _
-            keyValue = 32 Or _
-            (37 <= keyValue And keyValue <= 40) Or _
-            keyValue = 45 Or _
-            (48 <= keyValue And keyValue <= 57) Or _
-            (65 <= keyValue And keyValue <= 90) Or _
-            (112 <= keyValue And keyValue <= 123) Then
+        If keyValue = Keys.Clear Or keyValue = Keys.Enter Or _
+            (Keys.ShiftKey <= keyValue And keyValue <= Keys.Menu) Or _
+            keyValue = Keys.Space Or _
+            (Keys.Left <= keyValue And keyValue <= Keys.Down) Or _
+            keyValue = Keys.Insert Or _
+            (Keys.D0 <= keyValue And keyValue <= Keys.D9) Or _
+            (Keys.A <= keyValue And keyValue <= Keys.Z) Or _
+            (Keys.F1 <= keyValue And keyValue <= Keys.F12) Then
             Rshotkey = Dtoru(e.KeyData.ToString)
             RshotKeyBox.Text = Rshotkey
         End If
