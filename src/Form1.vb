@@ -162,13 +162,11 @@ Public Class Form1
             ' "asobi=6500". Everything from the first double null on, including the space padding,
             ' is cut off first.
             Dim buf2() As String = buf.Substring(0, buf.IndexOf(ControlChars.NullChar & ControlChars.NullChar)).Split(ControlChars.NullChar)
-            Dim fuzoroi As Integer = 0
             'keyと値を読み込む
             For Each lineStr As String In buf2
                 'KEY=値 を=で区切る
                 Dim key_value() As String = lineStr.Split("="c)
-                section = key_value(0)
-                Select Case section
+                Select Case key_value(0)
                     Case "nightmode"
                         nightmode = key_value(1)
                     Case "isfps"
@@ -240,7 +238,6 @@ Public Class Form1
                     Case "stagenum"
                         stagenum = key_value(1)
                 End Select
-                fuzoroi += 1
             Next
 
             ' String values are saved wrapped in double quotes and still carry them here, so the
