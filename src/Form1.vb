@@ -313,20 +313,9 @@ Public Class Form1
         Dim b13 As String = """" + Me.b13 + """"
 
         ' Switches, asobi and nolimitmode go out unquoted, so they appear in the file as bare
-        ' values and need no stripping on load.
-        Dim asobi As String = Me.asobi
-        Dim opskip As String = Me.opskip
-        Dim heavyreplay As String = Me.heavyreplay
-        Dim ispad As String = Me.ispad
-        Dim isfull As String = Me.isfull
-        Dim highpriority As String = Me.highpriority
-        Dim lowmode As String = Me.lowmode
-        Dim isfps As String = Me.isfps
-        Dim nightmode As String = Me.nightmode
-        ' Or 0 leaves the number unchanged and only forces the text into an Int64. Text that is
-        ' not a number is saved as 0, stage select off, like an empty box.
-        Dim stagenum As Int64 = If(IsNumeric(Me.stagenum), Me.stagenum Or 0, 0)
-        Dim nolimitmode As String = Me.nolimitmode
+        ' values and need no stripping on load. The stage goes out as a number: text that is not a
+        ' number is saved as 0, stage select off, like an empty box.
+        Dim stagenum As Int64 = If(IsNumeric(Me.stagenum), CLng(Me.stagenum), 0)
 
         ' As in Form1_Load, the file is the one beside the program, which the section write uses.
         Dim ap As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "config.lua")
