@@ -59,7 +59,7 @@ Public Class Form1
     ''' list given to every CBox in the designer, with index 0 as the blank item. An unknown or
     ''' empty name gives 0.
     ''' </summary>
-    Private Function padnakami(uni As String) As Int64
+    Private Function padnakami(uni As String) As Integer
         padnakami = 0
         If uni = "shot" Then
             padnakami = 1
@@ -84,7 +84,7 @@ Public Class Form1
     ''' Inverse of padnakami, used by the SelectedIndexChanged handlers. Indexes 1–8 give the role
     ''' names, while 0 (blank) or -1 (no selection) give "".
     ''' </summary>
-    Private Function padnakami2(uni As String) As String
+    Private Function padnakami2(uni As Integer) As String
         padnakami2 = ""
         If uni = 1 Then
             padnakami2 = "shot"
